@@ -1,0 +1,22 @@
+namespace AxdalvaRo
+{
+    /// <summary>
+    ///  <para>Provides data for the<see cref='Meter.MouseMove'/> event.</para>
+    /// </summary>
+    public class __Meter_MouseMoveEvent {
+
+        public short button;
+        public short shift;
+
+        public float x;
+
+        public float y;
+
+        public __Meter_MouseMoveEvent(short button, short shift, float x, float y) {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+}
