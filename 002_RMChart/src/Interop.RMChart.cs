@@ -76,6 +76,8 @@ namespace RMChart
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030009)]
         void SetProperties([In] RMC_Colors nBackColor = RMC_Colors.Default, [In] bool nAsGradient = false, [In] int nLeft = 0, [In] int nTop = 0, [In] int nWidth = 0, [In] int nHeight = 0, [In] GridBicolorMode nBicolor = GridBicolorMode.RMC_BICOLOR_NONE);
+        [DispId(0x68030008)]
+        RMC_Colors BackColor { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
     }
 
     [ComImport, TypeLibType((short) 0x10d0), ComConversionLoss, Guid("90D1582A-CB05-4089-A8F9-7C7DA9644D40")]
@@ -128,4 +130,107 @@ namespace RMChart
         [DispId(0x60030015), MethodImpl(MethodImplOptions.InternalCall)]
         int SetDataFile([MarshalAs(UnmanagedType.BStr), In] string sFileName, [MarshalAs(UnmanagedType.BStr), In] string sLines2Read = "", [MarshalAs(UnmanagedType.BStr), In] string sFields2Read = "", [MarshalAs(UnmanagedType.BStr), In] string sFieldDelimiter = ",", [In] bool nReverse = false);
     }
+
+    [ComImport, Guid("CB0DDDDB-706A-4E51-9DE9-190679F457FC"), TypeLibType((short) 0x10d0)]
+    public interface _clRegion
+    {
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030020)]
+        void SetProperties([In] int nLeft = 0, [In] int nTop = 0, [In] int nWidth = 0, [In] int nHeight = 0, [MarshalAs(UnmanagedType.BStr), In] string sFooter = "", [In] bool nShowBorder = false);
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030021)]
+        void AddCaption();
+        [DispId(0x68030001)]
+        _clCaption Caption { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030022)]
+        void AddGrid();
+        [DispId(0x68030002)]
+        _clGrid Grid { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030023)]
+        void AddDataAxis();
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030003)]
+        _clDax DataAxis([In] int nIndex);
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030024)]
+        void AddLabelAxis();
+        [DispId(0x68030004)]
+        _clLax LabelAxis { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030025)]
+        void AddLineSeries();
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030005)]
+        _clLineChart LineSeries([In] int nIndex);
+    }
+
+    [ComImport, Guid("04121917-0620-4DA6-98F7-AD46C4F99BE2"), TypeLibType((short) 0x10d0)]
+    public interface _RMChartX
+    {
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030030)]
+        void Reset();
+        [DispId(0x68030010)]
+        int RMCWidth { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+        [DispId(0x68030011)]
+        int RMCHeight { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030031)]
+        void AddRegion();
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030012)]
+        _clRegion get_RMCRegion([In] int nIndex);
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030032)]
+        void Draw([In] bool nFullDraw);
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030033)]
+        void Draw2File([MarshalAs(UnmanagedType.BStr), In] string sFileName);
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60030034)]
+        void Draw2Printer();
+    }
+
+    [ComImport, Guid("22DD85E7-DD3C-4E5D-8672-4F93C9C0F4E8"), TypeLibType((short) 0x10d0)]
+    public interface clInfo
+    {
+    }
+
+    public struct tRMC_INFO
+    {
+    }
+
+    /// <summary>Colours as ARGB values.</summary>
+    public enum RMC_Colors
+    {
+        Default = 0,
+        RMC_COLOR_BLACK = unchecked((int) 0xFF000000),
+        RMC_COLOR_WHITE = unchecked((int) 0xFFFFFFFF)
+    }
+
+    public enum BarSeriesType { RMC_BARSINGLE = 1 }
+
+    public enum BarSeriesStyle { RMC_BAR_FLAT = 1 }
+
+    public enum ValueLabels { RMC_VLABEL_NONE = 0, RMC_VALUE_NONE = 0 }
+
+    public enum Hatchmodes { RMC_HATCHBRUSH_OFF = 0, RMC_HATCH_NONE = 0 }
+
+    public enum DAxisAlignment { RMC_DATAAXISLEFT = 1, RMC_DAXIS_ALIGN_LEFT = 1 }
+
+    public enum AxisLineStyle { RMC_LINESTYLESOLID = 0, RMC_SOLID = 0 }
+
+    public enum TextAlignment { RMC_TEXTCENTER = 0, RMC_TEXT_CENTERED = 0, RMC_TEXT_HORIZONTAL = 1 }
+
+    public enum GridBicolorMode { RMC_BICOLOR_NONE = 0 }
+
+    public enum GridlessSeriesStyle { RMC_PIE_FLAT = 1 }
+
+    public enum PieDonutAlignment { RMC_FULL = 1 }
+
+    public enum ExplodeMode { RMC_EXPLODE_NONE = 0 }
+
+    public enum HighLowSeriesStyle { }
+
+    public enum LAxisAlignment { RMC_LABELAXISLEFT = 1, RMC_LAXIS_ALIGN_BOTTOM = 4 }
+
+    public enum LegendAlignment { }
+
+    public enum LegendStyle { RMC_LEGENDRECT = 1 }
+
+    public enum LineSeriesType { RMC_LINE = 1, RMC_LINE_SPLINE = 2 }
+
+    public enum LineSeriesStyle { RMC_LINE_WITHMARKERS = 1 }
+
+    public enum SeriesLineStyles { RMC_LINE_DASH = 1 }
+
+    public enum SeriesSymbolStyles { RMC_SYMBOL_NONE = 0, RMC_SERIES_CROSS = 1 }
 }

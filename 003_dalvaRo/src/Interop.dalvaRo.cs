@@ -731,7 +731,20 @@ namespace dalvaRo {
         }
         
         public void Dispose() {
-            this.Finalize();
+            System.Threading.Monitor.Enter(this);
+            try {
+                if ((this.m_ConnectionPoint != null)) {
+                    foreach (dalvaRo.__Meter_SinkHelper MeterHelper in this.m_aEventSinkHelpers) {
+                        this.m_ConnectionPoint.Unadvise(MeterHelper.m_dwCookie);
+                    }
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                    this.m_ConnectionPoint = null;
+                    this.m_aEventSinkHelpers = null;
+                }
+            }
+            finally {
+                System.Threading.Monitor.Exit(this);
+            }
             System.GC.SuppressFinalize(this);
         }
     }
@@ -743,6 +756,21 @@ namespace dalvaRo {
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FLicensed | System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
     [System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
     public class MeterClass : _Meter, dalvaRo.Meter, __Meter_Event {
+        
+        [System.Runtime.InteropServices.DispId(1745027116)]
+        public virtual extern double HandValue { get; set; }
+        
+        [System.Runtime.InteropServices.DispId(1745027089)]
+        public virtual extern double TicMaxNumber { get; set; }
+        
+        [System.Runtime.InteropServices.DispId(1745027088)]
+        public virtual extern double TicMinNumber { get; set; }
+        
+        [System.Runtime.InteropServices.DispId(1745027127)]
+        public virtual extern double PanelMax { get; set; }
+        
+        [System.Runtime.InteropServices.DispId(1745027126)]
+        public virtual extern double PanelMin { get; set; }
         
         [System.Runtime.InteropServices.DispId(-552)]
         public virtual extern void ShowAbout();
@@ -760,10 +788,34 @@ namespace dalvaRo {
     
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("23EAB2AC-B443-11D6-932F-0050BABCCA85")]
+    [System.Runtime.InteropServices.CoClass(typeof(MeterClass))]
+    public interface Meter : _Meter, __Meter_Event {
+    }
+    
+    [System.Runtime.InteropServices.ComEventInterface(typeof(dalvaRo.__Meter), typeof(dalvaRo.__Meter_EventProvider))]
+    [System.Runtime.InteropServices.ComVisible(false)]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
+    public interface __Meter_Event {
+    }
+    
+    [System.Runtime.InteropServices.ComImport()]
+    [System.Runtime.InteropServices.Guid("23EAB2AC-B443-11D6-932F-0050BABCCA85")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDual | System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FNonExtensible | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface _Meter {
-        [System.Runtime.CompilerServices.SpecialName()]
-        void _VtblGap7_482();
+        [System.Runtime.InteropServices.DispId(1745027116)]
+        double HandValue { get; set; }
+        
+        [System.Runtime.InteropServices.DispId(1745027089)]
+        double TicMaxNumber { get; set; }
+        
+        [System.Runtime.InteropServices.DispId(1745027088)]
+        double TicMinNumber { get; set; }
+        
+        [System.Runtime.InteropServices.DispId(1745027127)]
+        double PanelMax { get; set; }
+        
+        [System.Runtime.InteropServices.DispId(1745027126)]
+        double PanelMin { get; set; }
         
         [System.Runtime.InteropServices.DispId(-552)]
         void ShowAbout();
@@ -833,7 +885,6 @@ namespace dalvaRo {
     /// <summary>
     /// Event Declaration
     ///</summary>
-    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisible(false)]
     public delegate void __Meter_ChangeEventHandler([System.Runtime.InteropServices.In()] [System.Runtime.InteropServices.Out()] ref int HandIndex);
     
@@ -841,7 +892,6 @@ namespace dalvaRo {
     /// <summary>
     /// Event Declaration
     ///</summary>
-    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisible(false)]
     public delegate void __Meter_ClickEventHandler();
     
@@ -849,7 +899,6 @@ namespace dalvaRo {
     /// <summary>
     /// Event Declaration
     ///</summary>
-    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisible(false)]
     public delegate void __Meter_DblClickEventHandler();
 }

@@ -1,6 +1,6 @@
 Imports AxRMCHARTLib.AxRMChart
 Imports System.Text
-Partial Class MenuForm
+Partial Public Class MenuForm
 
     Public Sub New()
         MyBase.New()
