@@ -702,7 +702,7 @@ Public Class MainScreen
                 LastDepth = DEPTH
                 LastPressure1 = Pressure1
                 LastPressure2 = Pressure2
-                LastTension = TENSION
+                LastLogTension = TENSION
                 LogCounter = 0
             End If
 
