@@ -1,7 +1,8 @@
 // Stand-in for the RMChart ActiveX chart control, which cannot be had here. It keeps the regions
 // that the program adds (caption, grid, data axis, label axis, line series), reads series values
 // and labels from the delimited files it is given, draws a line chart of RMCWidth by RMCHeight,
-// saves it as a JPEG (Draw2File) and prints it on the default printer (Draw2Printer).
+// saves it as a JPEG (Draw2File) and prints it on the default printer, where there is one
+// (Draw2Printer).
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -67,6 +68,7 @@ namespace StandIns
             using (Bitmap bitmap = Render())
             using (PrintDocument document = new PrintDocument())
             {
+                if (!document.PrinterSettings.IsValid) return;
                 document.DefaultPageSettings.Landscape = RMCWidth > RMCHeight;
                 document.PrintPage += (sender, e) => e.Graphics.DrawImage(bitmap, e.MarginBounds.Location);
                 document.Print();
@@ -358,9 +360,10 @@ namespace StandIns
             return Values.Count;
         }
 
+        /// <summary>The middle of the index-th of slots equal slots across the plot.</summary>
         internal static float X(Rectangle plot, int slots, int index)
         {
-            return slots > 1 ? plot.Left + plot.Width * index / (float)(slots - 1) : plot.Left + plot.Width / 2f;
+            return plot.Left + plot.Width * (index + 0.5f) / Math.Max(1, slots);
         }
 
         /// <summary>The values as a line (a curve for splines), with a cross at each point.</summary>

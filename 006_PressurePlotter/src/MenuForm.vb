@@ -70,6 +70,10 @@ Partial Public Class MenuForm
                     PLogFileHandle = FreeFile()                                                                 'open pressure LOG file
                     ' Output mode replaces any earlier log with the same name.
                     FileOpen(PLogFileHandle, PLogFileName, OpenMode.Output, OpenAccess.Default, OpenShare.Default)
+                    ' Each recording averages its own samples.
+                    OneSecAvg = 1
+                    AvgPressure1 = 0
+                    AvgPressure2 = 0
                     ' Every path that stops Timer2 enables this button again.
                     MainMenu.SettingsButton.Enabled = False                                              'Disable the Setting Button
                     MainMenu.Timer2.Enabled = True                                                       'Start Recording

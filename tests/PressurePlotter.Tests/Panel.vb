@@ -38,7 +38,7 @@ Public Class Panel
 
     Public Sub Dispose() Implements IDisposable.Dispose
         oCP.Close()
-        Socat.Kill()
+        If Not Socat.HasExited Then Socat.Kill()
         Socat.WaitForExit()
     End Sub
 

@@ -43,7 +43,7 @@ Public Module Ui
                                                  Action()
                                                  If Pending IsNot Nothing Then Throw Pending
                                              Catch ex As Exception
-                                                 Failure = ex
+                                                 Failure = If(Pending, ex)
                                              Finally
                                                  For Each Poller As Windows.Forms.Timer In Pollers
                                                      Poller.Dispose()
