@@ -322,7 +322,14 @@ namespace StandIns
             using (Brush fore = new SolidBrush(RMChartStandIn.ToColor(textColor, Color.Black)))
             using (StringFormat centred = new StringFormat { Alignment = StringAlignment.Center })
             {
-                for (int i = 0; i < labels.Count; i++)
+                float widest = 0;
+                foreach (string label in labels)
+                {
+                    widest = Math.Max(widest, g.MeasureString(label, font).Width + 6);
+                }
+                // Every step-th label, so that no two overlap.
+                int step = Math.Max(1, (int)Math.Ceiling(widest * Math.Max(1, slots) / plot.Width));
+                for (int i = 0; i < labels.Count; i += step)
                 {
                     g.DrawString(labels[i], font, fore, LineSeries.X(plot, slots, i), plot.Bottom + 4, centred);
                 }
