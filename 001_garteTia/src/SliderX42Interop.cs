@@ -388,7 +388,7 @@ namespace garteTia
         {
             lock (this)
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __Slider_SinkHelper sink = (__Slider_SinkHelper)m_aEventSinkHelpers[i];
@@ -429,7 +429,7 @@ namespace garteTia
         {
             lock (this)
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __Slider_SinkHelper sink = (__Slider_SinkHelper)m_aEventSinkHelpers[i];
@@ -470,7 +470,7 @@ namespace garteTia
         {
             lock (this)
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __Slider_SinkHelper sink = (__Slider_SinkHelper)m_aEventSinkHelpers[i];
@@ -511,7 +511,7 @@ namespace garteTia
         {
             lock (this)
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __Slider_SinkHelper sink = (__Slider_SinkHelper)m_aEventSinkHelpers[i];
@@ -552,7 +552,7 @@ namespace garteTia
         {
             lock (this)
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __Slider_SinkHelper sink = (__Slider_SinkHelper)m_aEventSinkHelpers[i];
@@ -593,7 +593,7 @@ namespace garteTia
         {
             lock (this)
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __Slider_SinkHelper sink = (__Slider_SinkHelper)m_aEventSinkHelpers[i];
@@ -634,7 +634,7 @@ namespace garteTia
         {
             lock (this)
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __Slider_SinkHelper sink = (__Slider_SinkHelper)m_aEventSinkHelpers[i];
@@ -675,7 +675,7 @@ namespace garteTia
         {
             lock (this)
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __Slider_SinkHelper sink = (__Slider_SinkHelper)m_aEventSinkHelpers[i];
@@ -716,7 +716,7 @@ namespace garteTia
         {
             lock (this)
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __Slider_SinkHelper sink = (__Slider_SinkHelper)m_aEventSinkHelpers[i];
@@ -757,7 +757,7 @@ namespace garteTia
         {
             lock (this)
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __Slider_SinkHelper sink = (__Slider_SinkHelper)m_aEventSinkHelpers[i];
@@ -798,7 +798,7 @@ namespace garteTia
         {
             lock (this)
             {
-                int count = m_aEventSinkHelpers.Count;
+                int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
                 for (int i = 0; i < count; i++)
                 {
                     __Slider_SinkHelper sink = (__Slider_SinkHelper)m_aEventSinkHelpers[i];

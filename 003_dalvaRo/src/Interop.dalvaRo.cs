@@ -140,7 +140,7 @@ namespace dalvaRo {
             // Search for a matching delegate on the ArrayList.
             System.Threading.Monitor.Enter(this);
             try {
-                int EventArrayCount = this.m_aEventSinkHelpers.Count;
+                int EventArrayCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int ihelper = 0;
                 for (
                 ; (ihelper < EventArrayCount); 
@@ -193,7 +193,7 @@ namespace dalvaRo {
             // Search for a matching delegate on the ArrayList.
             System.Threading.Monitor.Enter(this);
             try {
-                int EventArrayCount = this.m_aEventSinkHelpers.Count;
+                int EventArrayCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int ihelper = 0;
                 for (
                 ; (ihelper < EventArrayCount); 
@@ -246,7 +246,7 @@ namespace dalvaRo {
             // Search for a matching delegate on the ArrayList.
             System.Threading.Monitor.Enter(this);
             try {
-                int EventArrayCount = this.m_aEventSinkHelpers.Count;
+                int EventArrayCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int ihelper = 0;
                 for (
                 ; (ihelper < EventArrayCount); 
@@ -299,7 +299,7 @@ namespace dalvaRo {
             // Search for a matching delegate on the ArrayList.
             System.Threading.Monitor.Enter(this);
             try {
-                int EventArrayCount = this.m_aEventSinkHelpers.Count;
+                int EventArrayCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int ihelper = 0;
                 for (
                 ; (ihelper < EventArrayCount); 
@@ -352,7 +352,7 @@ namespace dalvaRo {
             // Search for a matching delegate on the ArrayList.
             System.Threading.Monitor.Enter(this);
             try {
-                int EventArrayCount = this.m_aEventSinkHelpers.Count;
+                int EventArrayCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int ihelper = 0;
                 for (
                 ; (ihelper < EventArrayCount); 
@@ -405,7 +405,7 @@ namespace dalvaRo {
             // Search for a matching delegate on the ArrayList.
             System.Threading.Monitor.Enter(this);
             try {
-                int EventArrayCount = this.m_aEventSinkHelpers.Count;
+                int EventArrayCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int ihelper = 0;
                 for (
                 ; (ihelper < EventArrayCount); 
@@ -458,7 +458,7 @@ namespace dalvaRo {
             // Search for a matching delegate on the ArrayList.
             System.Threading.Monitor.Enter(this);
             try {
-                int EventArrayCount = this.m_aEventSinkHelpers.Count;
+                int EventArrayCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int ihelper = 0;
                 for (
                 ; (ihelper < EventArrayCount); 
@@ -511,7 +511,7 @@ namespace dalvaRo {
             // Search for a matching delegate on the ArrayList.
             System.Threading.Monitor.Enter(this);
             try {
-                int EventArrayCount = this.m_aEventSinkHelpers.Count;
+                int EventArrayCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int ihelper = 0;
                 for (
                 ; (ihelper < EventArrayCount); 
@@ -564,7 +564,7 @@ namespace dalvaRo {
             // Search for a matching delegate on the ArrayList.
             System.Threading.Monitor.Enter(this);
             try {
-                int EventArrayCount = this.m_aEventSinkHelpers.Count;
+                int EventArrayCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int ihelper = 0;
                 for (
                 ; (ihelper < EventArrayCount); 
@@ -617,7 +617,7 @@ namespace dalvaRo {
             // Search for a matching delegate on the ArrayList.
             System.Threading.Monitor.Enter(this);
             try {
-                int EventArrayCount = this.m_aEventSinkHelpers.Count;
+                int EventArrayCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int ihelper = 0;
                 for (
                 ; (ihelper < EventArrayCount); 
@@ -670,7 +670,7 @@ namespace dalvaRo {
             // Search for a matching delegate on the ArrayList.
             System.Threading.Monitor.Enter(this);
             try {
-                int EventArrayCount = this.m_aEventSinkHelpers.Count;
+                int EventArrayCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int ihelper = 0;
                 for (
                 ; (ihelper < EventArrayCount); 

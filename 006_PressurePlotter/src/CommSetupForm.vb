@@ -58,8 +58,7 @@ Public Class CommSetupForm
     End Function
 
     ''' <summary>
-    ''' The callers read the selections even after Cancel, so the configured port is always listed
-    ''' and every list starts on the current setting.
+    ''' Every list starts on the current setting, and the configured port is always listed.
     ''' </summary>
     Private Sub CommSetupForm_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         If Visible = True Then

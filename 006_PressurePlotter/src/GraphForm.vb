@@ -172,10 +172,11 @@ Public Class GraphForm
 
         SaveFileDialog1.Filter = "JPG Files (*.jpg) |*.jpg"
 
+        SaveFileDialog1.FileName = ""
         SaveFileDialog1.ShowDialog()
 
-        ' A cancelled dialog leaves FileName empty, so nothing is saved and the timer keeps
-        ' running.
+        ' FileName is cleared first, so a cancelled dialog leaves it empty, nothing is saved and
+        ' the timer keeps running.
         If SaveFileDialog1.FileName = "" Then
 
         Else

@@ -249,10 +249,10 @@ Public Class MainScreen
                         MainScreenMenu.Pressure2Label.Visible = False
                     End If
                 Else
-                    ' DEPTH here is the previous tick's value, already signed and formatted below.
-                    ' A negative depth therefore always selects the shorter frame, and the tick on
-                    ' which depth first reaches 10000 is still read with the old length.
-                    If Val(DEPTH) >= 10000 Then   'm-0017
+                    ' DEPTH here is the previous tick's value, already signed and formatted below,
+                    ' so its size is compared. The tick on which depth first reaches 10000 is still
+                    ' read with the old length.
+                    If Math.Abs(Val(DEPTH)) >= 10000 Then   'm-0017
                         If DisplayPressure1 = True Or DisplayPressure2 = True Then 'Pressure Added
                             BytesToRead = 44
                         Else
@@ -430,10 +430,10 @@ Public Class MainScreen
                                             MainScreenMenu.AxSlider.Max = 5000
                                             MainScreenMenu.AxSlider.TicEnd = 5000
                                         Else
-                                            MainScreenMenu.AxSlider.TicMaxNumber = 5
+                                            MainScreenMenu.AxSlider.TicMaxNumber = 2.5
                                             MainScreenMenu.AxSlider.TicLineNum = 20
                                             MainScreenMenu.AxSlider.Max = 2500
-                                            MainScreenMenu.AxSlider.TicEnd = 5000
+                                            MainScreenMenu.AxSlider.TicEnd = 2500
                                         End If
                                     ElseIf LineOfText = "10000" Then
                                         SetTensionScale.BarScale0_10000.Checked = True
@@ -443,10 +443,10 @@ Public Class MainScreen
                                             MainScreenMenu.AxSlider.Max = 10000
                                             MainScreenMenu.AxSlider.TicEnd = 10000
                                         Else
-                                            MainScreenMenu.AxSlider.TicMaxNumber = 10
+                                            MainScreenMenu.AxSlider.TicMaxNumber = 5
                                             MainScreenMenu.AxSlider.TicLineNum = 20
                                             MainScreenMenu.AxSlider.Max = 5000
-                                            MainScreenMenu.AxSlider.TicEnd = 10000
+                                            MainScreenMenu.AxSlider.TicEnd = 5000
                                         End If
                                     Else
                                         SetTensionScale.BarScale0_20000.Checked = True
@@ -636,6 +636,7 @@ Public Class MainScreen
             End If
             If Sign = "-" Then
                 DEPTH = Str(Val(DEPTH) * (-1))
+                Sign = ""   'Applied Once, So A Tick Without A Good Frame Keeps The Signed Depth
             End If
             ' Depth is shown with one decimal. For example, 1234.56 becomes "1234.6".
             DEPTH = Format(Val(DEPTH), ".0")

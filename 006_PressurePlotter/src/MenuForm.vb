@@ -60,6 +60,7 @@ Partial Public Class MenuForm
     End Sub
 
     Private Sub StartRecordButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartRecordButton.Click
+        If MainMenu.Timer2.Enabled = True Then Exit Sub 'A Recording Already Running Carries On
         If (DisplayPressure1 Or DisplayPressure2) And (COMTimeOut = False) Then
             ' Timer2 is held off while the log file is opened, so a failed open leaves recording
             ' stopped and the settings button enabled.
@@ -257,6 +258,13 @@ Partial Public Class MenuForm
                                 Pressure1 = Mid(DstringRead, 28, 6)
                                 Pressure2 = Mid(DstringRead, 35, 6)
                             End If
+                            ' Only the freshly parsed raw values are converted, and the result is
+                            ' written back into Pressure1 and Pressure2. Example: 1000 becomes
+                            ' 2548.08399.
+                            If (PressureUnits = "M" Or PressureUnits = "G") Then                        'Meters or Grams enabled 
+                                Pressure1 = Str(Val(Pressure1) * 2.54808399)                            'convert pressure to pounds
+                                Pressure2 = Str(Val(Pressure2) * 2.54808399)                            'convert pressure to pounds
+                            End If
                         End If
                     End If
 
@@ -264,13 +272,6 @@ Partial Public Class MenuForm
                 End Try
             End If                                                                  'End test mode condition
         End If                                                                       'End first time condition
-        ' This runs on every tick, including test mode and ticks where no reply was parsed. It
-        ' writes the result back into Pressure1 and Pressure2, so it assumes they hold freshly
-        ' loaded raw values. Example: 1000 becomes 2548.08399.
-        If (PressureUnits = "M" Or PressureUnits = "G") Then                        'Meters or Grams enabled 
-            Pressure1 = Str(Val(Pressure1) * 2.54808399)                            'convert pressure to pounds
-            Pressure2 = Str(Val(Pressure2) * 2.54808399)                            'convert pressure to pounds
-        End If
 
 
         MainMenu.PressureDisplayBox1.Text = Pressure1
@@ -465,10 +466,10 @@ Partial Public Class MenuForm
                     intData = 8
             End Select
         End If
+        If CommSettings.bGo = False Then Exit Sub 'Cancel Keeps The Port And Its Settings
 
-        ' These lines run even when bGo is False. intCommPort takes the text from the fourth
-        ' character on, so COM3 gives 3. Baud and data bits are then taken from the selected items
-        ' themselves.
+        ' intCommPort takes the text from the fourth character on, so COM3 gives 3. Baud and data
+        ' bits are then taken from the selected items themselves.
         intCommPort = CInt(Mid(CommSettings.ComboBox1.SelectedItem, 4))
         intBaud = CommSettings.ComboBox2.SelectedItem
         intData = CommSettings.ComboBox4.SelectedItem

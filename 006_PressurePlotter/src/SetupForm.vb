@@ -82,17 +82,17 @@ Public Class SetupForm
         Else
             If SetTensionScale.BarScale0_5000.Checked = True Then
                 With MainScreenMenu
-                    .AxSlider.TicMaxNumber = 5
+                    .AxSlider.TicMaxNumber = 2.5
                     .AxSlider.TicLineNum = 20
                     .AxSlider.Max = 2500
-                    .AxSlider.TicEnd = 5000
+                    .AxSlider.TicEnd = 2500
                 End With
             ElseIf SetTensionScale.BarScale0_10000.Checked = True Then
                 With MainScreenMenu
-                    .AxSlider.TicMaxNumber = 10
+                    .AxSlider.TicMaxNumber = 5
                     .AxSlider.TicLineNum = 20
                     .AxSlider.Max = 5000
-                    .AxSlider.TicEnd = 10000
+                    .AxSlider.TicEnd = 5000
                 End With
             ElseIf SetTensionScale.BarScale0_15000.Checked = True Then
                 With MainScreenMenu
@@ -208,6 +208,7 @@ Public Class SetupForm
                     intData = 8
             End Select
         End If
+        If CommSettings.bGo = False Then Exit Sub 'Cancel Keeps The Port And Its Settings
 
         ' Mid from the fourth character drops a three-letter prefix, so "COM3" gives 3.
         intCommPort = CInt(Mid(CommSettings.ComboBox1.SelectedItem, 4))

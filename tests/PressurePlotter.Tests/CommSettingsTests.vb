@@ -30,13 +30,19 @@ Public Class CommSettingsTests
                                         Assert.True(CommConnected)
                                         Assert.Equal("CONNECTED", SetupMenu.CommConnectedBox.Text)
 
-                                        ' The panel is unplugged; Cancel keeps the settings and the
-                                        ' reconnect fails.
-                                        Line.Dispose()
-                                        Answer("Comm Port Settings", "Cancel")
+                                        ' Cancel keeps the port and its settings.
+                                        WhenShown("Comm Port Settings", Sub(Dialog)
+                                                                            CommSettings.ComboBox2.SelectedItem = "9600"
+                                                                            Click(CommSettings.CancelCommButton)
+                                                                        End Sub)
                                         Click(SetupMenu.CommSettingsButton)
-                                        Assert.False(CommSettings.bGo)
                                         Assert.Equal("COM 1 19200", SetupMenu.CommSettingsBox.Text)
+                                        Assert.Equal(19200, intBaud)
+
+                                        ' The panel is unplugged; the reconnect fails.
+                                        Line.Dispose()
+                                        Answer("Comm Port Settings", "OK")
+                                        Click(SetupMenu.CommSettingsButton)
                                         Assert.False(CommConnected)
                                         Assert.Equal("NOT CONNECTED", MainScreenMenu.CommConnectedBox.Text)
                                         Assert.Equal(Color.Red, MainScreenMenu.CommSettingsBox.ForeColor)

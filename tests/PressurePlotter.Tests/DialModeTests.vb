@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports Xunit
 Imports Pressure_Plotter
 
@@ -32,6 +33,15 @@ Public Class DialModeTests
                                     End Sub)
                    End Using
                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The dial's event provider lets a handler be removed when none is connected.
+    ''' </summary>
+    <Fact>
+    Public Sub RemovingAHandlerWhenNoneIsConnectedDoesNothing()
+        Dim Provider As Object = Activator.CreateInstance(GetType(dalvaRo.MeterClass).Assembly.GetType("dalvaRo.__Meter_EventProvider"), BindingFlags.Instance Or BindingFlags.Public, Nothing, {Nothing}, Nothing)
+        Provider.GetType().GetMethod("remove_Change").Invoke(Provider, {Nothing})
     End Sub
 
 End Class

@@ -68,12 +68,16 @@ Public Class GraphTests
                                                       End Sub)
                                  Click(PlotDisplay.cmdSaveAs)
                                  Assert.True(File.Exists(Named))
+                                 File.Delete(Named)
+                                 Answer("Save As", "Cancel")
+                                 Click(PlotDisplay.cmdSaveAs)
+                                 Assert.False(File.Exists(Named))
                                  Answer("Pressure Chart", "No")
                                  Click(PlotDisplay.cmdPrint)
                                  Answer("Pressure Chart", "Yes")
                                  Click(PlotDisplay.cmdPrint)
                              End Sub)
-                   Assert.Equal({"Pressure Graph", "Save As", "Save As", "Pressure Chart", "Pressure Chart"}, Answered)
+                   Assert.Equal({"Pressure Graph", "Save As", "Save As", "Save As", "Pressure Chart", "Pressure Chart"}, Answered)
                End Sub)
     End Sub
 

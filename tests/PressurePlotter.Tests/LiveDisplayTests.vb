@@ -34,7 +34,7 @@ Public Class LiveDisplayTests
     <Fact>
     Public Sub MetricFramesSignTheDepthAndScaleThePressures()
         Ui.Run(Sub()
-                   Using New Panel("M D -1250.4 12.0 800 1000 500")
+                   Using New Panel("M D -1250.4 12.0 800 1000 500" & vbLf & "X D -1250.4 12.0 800 1000 500")
                        StartProgram(Sub()
                                         LastMUnits = ""
                                         DisplayPressure1 = True : DisplayPressure2 = True
@@ -46,6 +46,9 @@ Public Class LiveDisplayTests
                                         Assert.Equal("-1250.4", MainScreenMenu.DepthDisplayBox.Text)
                                         Assert.Equal(" 2548.08399", MainScreenMenu.PressureDisplayBox1.Text)
                                         Assert.Equal(" 1274.041995", MainScreenMenu.PressureDisplayBox2.Text)
+                                        ' A garbled frame keeps the last depth, sign and all.
+                                        Tick(MainScreenMenu.Timer1)
+                                        Assert.Equal("-1250.4", MainScreenMenu.DepthDisplayBox.Text)
                                     End Sub)
                    End Using
                End Sub)

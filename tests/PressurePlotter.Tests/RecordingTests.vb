@@ -70,6 +70,10 @@ Public Class RecordingTests
                                  Assert.False(MainMenu.SettingsButton.Enabled)
                                  Elapse(Enumerable.Range(1000, 10).ToArray())
                                  Assert.Equal(" 111", MainMenu.ElaspedTimeBox.Text)
+                                 ' Start again carries on with the running recording.
+                                 Answer("Recording Time Error", "OK")
+                                 Click(MainMenu.StartRecordButton)
+                                 Assert.True(MainMenu.Timer2.Enabled)
                                  Answer("Pressure Graph", "&Close")
                                  Elapse(Enumerable.Repeat(2000, 111).ToArray())
                                  Assert.False(MainMenu.Timer2.Enabled)
