@@ -380,10 +380,10 @@ Public Class MainScreen
                             End Select
                         End If
                         LastMUnits = MUnits
-                        ' For the M and G unit codes, pressures are scaled by this factor and
-                        ' stored back as text. For example, 100 becomes " 254.808399", with the
-                        ' leading space that Str adds.
-                        If MUnits = "M" Or MUnits = "G" Then
+                        ' For the M and G unit codes, pressures read from this frame are scaled by
+                        ' this factor and stored back as text. For example, 100 becomes
+                        ' " 254.808399", with the leading space that Str adds.
+                        If (MUnits = "M" Or MUnits = "G") And (BytesToRead = 43 Or BytesToRead = 44) Then
                             Pressure1 = Str(Val(Pressure1) * 2.54808399)
                             Pressure2 = Str(Val(Pressure2) * 2.54808399)
                         End If

@@ -63,6 +63,7 @@ Public Class LiveDisplayTests
         Ui.Run(Sub()
                    Using New Panel("G U 9999.0 10.0 1500 0 0" & vbLf & "G U 10000.0 20.0 1600 0 0" & vbLf & "G U 10001.0 30.0 1700 0 0", " --no-pressures")
                        StartProgram(Sub()
+                                        Pressure1 = "1000"
                                         Tick(MainScreenMenu.Timer1)
                                         Assert.Equal("9999.0", MainScreenMenu.DepthDisplayBox.Text)
                                         Assert.Equal("  1500", MainScreenMenu.TensionDisplayBox.Text)
@@ -74,6 +75,8 @@ Public Class LiveDisplayTests
                                         Assert.Equal("10001.0", MainScreenMenu.DepthDisplayBox.Text)
                                         Assert.Equal("  30.0", MainScreenMenu.SpeedTextBox.Text)
                                         Assert.Equal("  1700", MainScreenMenu.TensionDisplayBox.Text)
+                                        ' Frames without pressures leave the last pressure as it was.
+                                        Assert.Equal("1000", Pressure1)
                                     End Sub)
                    End Using
                End Sub)
