@@ -23,4 +23,4 @@ socat=$!
 trap 'kill $socat 2>/dev/null' EXIT
 while [ ! -e COM1 ]; do sleep 0.1; done
 MONO_IOMAP=all LD_PRELOAD="$root/stubs/bin/pty_modem_lines.so" \
-    mono "$root/006_PressurePlotter/src/bin/Debug/net48/PressurePlotter.exe"
+    mono "$root/PressurePlotter/bin/Debug/net48/PressurePlotter.exe"
