@@ -56,7 +56,7 @@ namespace AxdalvaRo
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("HandValue",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.HandValue = (double)value;
+                ocx.HandValue = value;
             }
         }
 
@@ -74,7 +74,7 @@ namespace AxdalvaRo
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicMaxNumber",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicMaxNumber = (double)value;
+                ocx.TicMaxNumber = value;
             }
         }
 
@@ -92,7 +92,7 @@ namespace AxdalvaRo
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicMinNumber",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicMinNumber = (double)value;
+                ocx.TicMinNumber = value;
             }
         }
 
@@ -110,7 +110,7 @@ namespace AxdalvaRo
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("PanelMax",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.PanelMax = (double)value;
+                ocx.PanelMax = value;
             }
         }
 
@@ -128,7 +128,7 @@ namespace AxdalvaRo
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("PanelMin",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.PanelMin = (double)value;
+                ocx.PanelMin = value;
             }
         }
 

@@ -61,7 +61,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("AutoRedraw",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.AutoRedraw = (bool)value;
+                ocx.AutoRedraw = value;
             }
         }
 
@@ -74,7 +74,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("MouseIcon", 
                     AxHost.ActiveXInvokeKind.PropertyGet);
-                return (Image)AxHost.GetPictureFromIPicture(ocx.MouseIcon);
+                return AxHost.GetPictureFromIPicture(ocx.MouseIcon);
             }
             set
             {
@@ -97,7 +97,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("MousePointer",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.MousePointer = (MousePointerConstants)value;
+                ocx.MousePointer = value;
             }
         }
 
@@ -142,7 +142,7 @@ namespace AxgarteTia
 
                 if (null != ocx)
                 {
-                    ocx.Enabled = (bool)value;
+                    ocx.Enabled = value;
                 }
 
             }
@@ -163,7 +163,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("BorderWidth",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.BorderWidth = (int)value;
+                ocx.BorderWidth = value;
             }
         }
 
@@ -200,7 +200,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("OutLineStyle",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.OutLineStyle = (int)value;
+                ocx.OutLineStyle = value;
             }
         }
 
@@ -218,7 +218,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("InLineStyle",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.InLineStyle = (int)value;
+                ocx.InLineStyle = value;
             }
         }
 
@@ -274,7 +274,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("OutLineWidth",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.OutLineWidth = (int)value;
+                ocx.OutLineWidth = value;
             }
         }
 
@@ -292,7 +292,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("InLineWidth",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.InLineWidth = (int)value;
+                ocx.InLineWidth = value;
             }
         }
 
@@ -305,7 +305,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("BackPicture",
                     AxHost.ActiveXInvokeKind.PropertyGet);
-                return (Image)AxHost.GetPictureFromIPicture(ocx.BackPicture);
+                return AxHost.GetPictureFromIPicture(ocx.BackPicture);
             }
             set
             {
@@ -329,7 +329,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("BarStart",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.BarStart = (double)value;
+                ocx.BarStart = value;
             }
         }
 
@@ -347,7 +347,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("BarEnd",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.BarEnd = (double)value;
+                ocx.BarEnd = value;
             }
         }
 
@@ -365,7 +365,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("BarInner",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.BarInner = (double)value;
+                ocx.BarInner = value;
             }
         }
 
@@ -383,7 +383,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("BarOuter",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.BarOuter = (double)value;
+                ocx.BarOuter = value;
             }
         }
 
@@ -401,7 +401,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("BarStyle",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.BarStyle = (int)value;
+                ocx.BarStyle = value;
             }
         }
 
@@ -419,7 +419,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("OffLibrary",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.OffLibrary = (int)value;
+                ocx.OffLibrary = value;
             }
         }
 
@@ -432,7 +432,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("OffPicture",
                     AxHost.ActiveXInvokeKind.PropertyGet);
-                return (Image)AxHost.GetPictureFromIPicture(ocx.OffPicture);
+                return AxHost.GetPictureFromIPicture(ocx.OffPicture);
             }
             set
             {
@@ -475,7 +475,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("OnLibrary",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.OnLibrary = (int)value;
+                ocx.OnLibrary = value;
             }
         }
 
@@ -507,7 +507,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("OnPicture",
                     AxHost.ActiveXInvokeKind.PropertyGet);
-                return (Image)AxHost.GetPictureFromIPicture(ocx.OnPicture);
+                return AxHost.GetPictureFromIPicture(ocx.OnPicture);
             }
             set
             {
@@ -531,7 +531,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("KnobStyle",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.KnobStyle = (int)value;
+                ocx.KnobStyle = value;
             }
         }
 
@@ -549,7 +549,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("KnobLibrary",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.KnobLibrary = (int)value;
+                ocx.KnobLibrary = value;
             }
         }
 
@@ -581,7 +581,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("KnobPicture",
                     AxHost.ActiveXInvokeKind.PropertyGet);
-                return (Image)AxHost.GetPictureFromIPicture(ocx.KnobPicture);
+                return AxHost.GetPictureFromIPicture(ocx.KnobPicture);
             }
             set
             {
@@ -605,7 +605,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("KnobInner",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.KnobInner = (double)value;
+                ocx.KnobInner = value;
             }
         }
 
@@ -623,7 +623,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("KnobOuter",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.KnobOuter = (double)value;
+                ocx.KnobOuter = value;
             }
         }
 
@@ -641,7 +641,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("KnobWidth",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.KnobWidth = (int)value;
+                ocx.KnobWidth = value;
             }
         }
 
@@ -659,7 +659,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("Max",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.Max = (double)value;
+                ocx.Max = value;
             }
         }
 
@@ -677,7 +677,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("Min",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.Min = (double)value;
+                ocx.Min = value;
             }
         }
 
@@ -696,7 +696,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("Value",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.Value = (double)value;
+                ocx.Value = value;
             }
         }
 
@@ -714,7 +714,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("SnapEnabled",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.SnapEnabled = (bool)value;
+                ocx.SnapEnabled = value;
             }
         }
 
@@ -732,7 +732,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("Orientation",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.Orientation = (int)value;
+                ocx.Orientation = value;
             }
         }
 
@@ -750,7 +750,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("Direction",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.Direction = (int)value;
+                ocx.Direction = value;
             }
         }
 
@@ -768,7 +768,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("SnapValue",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.SnapValue = (double)value;
+                ocx.SnapValue = value;
             }
         }
 
@@ -786,7 +786,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("DigitalX",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.DigitalX = (double)value;
+                ocx.DigitalX = value;
             }
         }
 
@@ -804,7 +804,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("DigitalY",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.DigitalY = (double)value;
+                ocx.DigitalY = value;
             }
         }
 
@@ -822,7 +822,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("DigitalFontID",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.DigitalFontID = (int)value;
+                ocx.DigitalFontID = value;
             }
         }
 
@@ -859,7 +859,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("DigitalStyle",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.DigitalStyle = (int)value;
+                ocx.DigitalStyle = value;
             }
         }
 
@@ -877,7 +877,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("DigitalDecimals",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.DigitalDecimals = (int)value;
+                ocx.DigitalDecimals = value;
             }
         }
 
@@ -895,7 +895,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("MouseControl",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.MouseControl = (int)value;
+                ocx.MouseControl = value;
             }
         }
 
@@ -913,7 +913,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicNum",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicNum = (int)value;
+                ocx.TicNum = value;
             }
         }
 
@@ -931,7 +931,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicID",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicID = (int)value;
+                ocx.TicID = value;
             }
         }
 
@@ -968,7 +968,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicLineNum",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicLineNum = (int)value;
+                ocx.TicLineNum = value;
             }
         }
 
@@ -986,7 +986,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicLineWidth",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicLineWidth = (int)value;
+                ocx.TicLineWidth = value;
             }
         }
 
@@ -1004,7 +1004,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicLineOuter",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicLineOuter = (double)value;
+                ocx.TicLineOuter = value;
             }
         }
 
@@ -1022,7 +1022,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicLineInner",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicLineInner = (double)value;
+                ocx.TicLineInner = value;
             }
         }
 
@@ -1040,7 +1040,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicLineStyle",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicLineStyle = (int)value;
+                ocx.TicLineStyle = value;
             }
         }
 
@@ -1077,7 +1077,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicNumberFontID",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicNumberFontID = (int)value;
+                ocx.TicNumberFontID = value;
             }
         }
 
@@ -1113,7 +1113,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicNumerical",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicNumerical = (bool)value;
+                ocx.TicNumerical = value;
             }
         }
 
@@ -1131,7 +1131,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicNumberPosition",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicNumberPosition = (double)value;
+                ocx.TicNumberPosition = value;
             }
         }
 
@@ -1149,7 +1149,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicMaxNumber",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicMaxNumber = (double)value;
+                ocx.TicMaxNumber = value;
             }
         }
 
@@ -1167,7 +1167,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicMinNumber",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicMinNumber = (double)value;
+                ocx.TicMinNumber = value;
             }
         }
 
@@ -1185,7 +1185,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicEnd",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicEnd = (double)value;
+                ocx.TicEnd = value;
             }
         }
 
@@ -1203,7 +1203,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("TicStart",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.TicStart = (double)value;
+                ocx.TicStart = value;
             }
         }
 
@@ -1221,7 +1221,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("CaptionNum",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.CaptionNum = (int)value;
+                ocx.CaptionNum = value;
             }
         }
 
@@ -1239,7 +1239,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("CaptionID",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.CaptionID = (int)value;
+                ocx.CaptionID = value;
             }
         }
 
@@ -1294,7 +1294,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("CaptionFontID",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.CaptionFontID = (int)value;
+                ocx.CaptionFontID = value;
             }
         }
 
@@ -1312,7 +1312,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("CaptionX",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.CaptionX = (double)value;
+                ocx.CaptionX = value;
             }
         }
 
@@ -1330,7 +1330,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("CaptionY",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.CaptionY = (double)value;
+                ocx.CaptionY = value;
             }
         }
 
@@ -1348,7 +1348,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("CaptionAngle",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.CaptionAngle = (double)value;
+                ocx.CaptionAngle = value;
             }
         }
 
@@ -1366,7 +1366,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("FontNum",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.FontNum = (int)value;
+                ocx.FontNum = value;
             }
         }
 
@@ -1384,7 +1384,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("FontID",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.FontID = (int)value;
+                ocx.FontID = value;
             }
         }
 
@@ -1399,7 +1399,7 @@ namespace AxgarteTia
             {
                 if ((ocx != null) && base.PropsValid())
                 {
-                    return (Font)AxHost.GetFontFromIFont(ocx.Font);
+                    return AxHost.GetFontFromIFont(ocx.Font);
                 }
                 else
                 {
@@ -1449,7 +1449,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("Image",
                     AxHost.ActiveXInvokeKind.PropertyGet);
-                return (Image)AxHost.GetPictureFromIPicture(ocx.Image);
+                return AxHost.GetPictureFromIPicture(ocx.Image);
             }
         }
 
@@ -1467,7 +1467,7 @@ namespace AxgarteTia
             {
                 if (null == ocx) throw new AxHost.InvalidActiveXStateException("LibraryDescription",
                     AxHost.ActiveXInvokeKind.PropertySet);
-                ocx.LibraryDescription = (string)value;
+                ocx.LibraryDescription = value;
             }
         }
 

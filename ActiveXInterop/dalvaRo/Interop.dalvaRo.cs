@@ -703,7 +703,6 @@ namespace dalvaRo {
         private System.Runtime.InteropServices.UCOMIConnectionPoint m_ConnectionPoint;
         
         private void Init() {
-            System.Runtime.InteropServices.UCOMIConnectionPoint tempConnectionPoint = null;
             System.Guid IID_Meter = new System.Guid(new byte[] {
                         173,
                         178,
@@ -721,8 +720,7 @@ namespace dalvaRo {
                         188,
                         202,
                         133});
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref IID_Meter, out tempConnectionPoint);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(tempConnectionPoint));
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref IID_Meter, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
         

@@ -360,10 +360,8 @@ namespace garteTia
 
         private void Init() 
         {
-            UCOMIConnectionPoint pCP = null;
             System.Guid g = new System.Guid(new byte[16] {93,180,234,35,67,180,214,17,147,47,0,80,186,188,202,133});
-            m_ConnectionPointContainer.FindConnectionPoint(ref g, out pCP);
-            m_ConnectionPoint = (UCOMIConnectionPoint)pCP;
+            m_ConnectionPointContainer.FindConnectionPoint(ref g, out m_ConnectionPoint);
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
