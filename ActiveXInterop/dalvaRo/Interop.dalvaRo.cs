@@ -28,39 +28,39 @@ namespace dalvaRo {
         
         public int m_dwCookie;
         
-        public void MouseUp(ref short a, ref short b, ref float c, ref float d) {
+        public void MouseUp(ref short button, ref short shift, ref float x, ref float y) {
             if ((this.m_MouseUpDelegate != null)) {
-                this.m_MouseUpDelegate(ref a, ref b, ref c, ref d);
+                this.m_MouseUpDelegate(ref button, ref shift, ref x, ref y);
             }
         }
         
-        public void MouseMove(ref short a, ref short b, ref float c, ref float d) {
+        public void MouseMove(ref short button, ref short shift, ref float x, ref float y) {
             if ((this.m_MouseMoveDelegate != null)) {
-                this.m_MouseMoveDelegate(ref a, ref b, ref c, ref d);
+                this.m_MouseMoveDelegate(ref button, ref shift, ref x, ref y);
             }
         }
         
-        public void MouseDown(ref short a, ref short b, ref float c, ref float d) {
+        public void MouseDown(ref short button, ref short shift, ref float x, ref float y) {
             if ((this.m_MouseDownDelegate != null)) {
-                this.m_MouseDownDelegate(ref a, ref b, ref c, ref d);
+                this.m_MouseDownDelegate(ref button, ref shift, ref x, ref y);
             }
         }
         
-        public void KeyUp(ref short a, ref short b) {
+        public void KeyUp(ref short keyCode, ref short shift) {
             if ((this.m_KeyUpDelegate != null)) {
-                this.m_KeyUpDelegate(ref a, ref b);
+                this.m_KeyUpDelegate(ref keyCode, ref shift);
             }
         }
         
-        public void KeyPress(ref short a) {
+        public void KeyPress(ref short keyAscii) {
             if ((this.m_KeyPressDelegate != null)) {
-                this.m_KeyPressDelegate(ref a);
+                this.m_KeyPressDelegate(ref keyAscii);
             }
         }
         
-        public void KeyDown(ref short a, ref short b) {
+        public void KeyDown(ref short keyCode, ref short shift) {
             if ((this.m_KeyDownDelegate != null)) {
-                this.m_KeyDownDelegate(ref a, ref b);
+                this.m_KeyDownDelegate(ref keyCode, ref shift);
             }
         }
         
@@ -76,15 +76,15 @@ namespace dalvaRo {
             }
         }
         
-        public void Change(ref int a) {
+        public void Change(ref int handIndex) {
             if ((this.m_ChangeDelegate != null)) {
-                this.m_ChangeDelegate(ref a);
+                this.m_ChangeDelegate(ref handIndex);
             }
         }
         
-        public void Turn(ref int a) {
+        public void Turn(ref int handIndex) {
             if ((this.m_TurnDelegate != null)) {
-                this.m_TurnDelegate(ref a);
+                this.m_TurnDelegate(ref handIndex);
             }
         }
         
