@@ -76,16 +76,15 @@ Public Class GraphForm
 
         With Chart.get_RMCRegion(1)
 
-            Dim TimeString As String = nCount
+            Dim LinesToRead As String
 
             ' Points shown are record minutes times 6, so "2" gives " 12" (Str adds a leading
             ' space).
-            TimeString = Str(Val(RecordTime) * 6)
+            LinesToRead = Str(Val(RecordTime) * 6)
 
-            ' A relative name, read from the current directory. It matches PLogFileName in
-            ' MainModule and must change with it.
-            .LineSeries(1).SetDataFile("pressurelog.txt", TimeString, sPressureParam, ",", False)
-            .LabelAxis.SetLabelFile("pressurelog.txt", TimeString, "1", ",", False)
+            ' A relative name, read from the current directory.
+            .LineSeries(1).SetDataFile(PLogFileName, LinesToRead, sPressureParam, ",", False)
+            .LabelAxis.SetLabelFile(PLogFileName, LinesToRead, "1", ",", False)
 
         End With
 
@@ -132,18 +131,18 @@ Public Class GraphForm
                 .AddLabelAxis()
                 .LabelAxis.SetProperties(1, Val(RecordTime) * 6, RMC_LAXIS_ALIGN_BOTTOM, 8, RMC_COLOR_BLACK, RMC_TEXT_CENTERED, RMC_COLOR_BLACK, RMC_SOLID, "TIME" & vbCrLf & Today)
 
-                Dim TimeString As String
+                Dim LinesToRead As String
 
-                TimeString = Str(Val(RecordTime) * 6)
+                LinesToRead = Str(Val(RecordTime) * 6)
 
-                .LabelAxis.SetLabelFile("pressurelog.txt", TimeString, "1", ",", False)
+                .LabelAxis.SetLabelFile(PLogFileName, LinesToRead, "1", ",", False)
 
                 .AddLineSeries()
                 .LineSeries(1).SetProperties(RMC_LINE_SPLINE, RMC_LINE_WITHMARKERS, RMC_LINE_DASH, False, RMC_COLOR_BLACK, RMC_SERIES_CROSS, 1, RMC_VALUE_NONE, RMC_HATCH_NONE)
 
                 ' Column 1 is plotted until the first tick switches the series to the pressure
                 ' column.
-                .LineSeries(1).SetDataFile("pressurelog.txt", TimeString, "1", ",", False)
+                .LineSeries(1).SetDataFile(PLogFileName, LinesToRead, "1", ",", False)
 
             End With
 
@@ -168,8 +167,6 @@ Public Class GraphForm
     End Sub
 
     Private Sub cmdSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveAs.Click
-        Dim FileName As String = ""
-
         SaveFileDialog1.Filter = "JPG Files (*.jpg) |*.jpg"
 
         SaveFileDialog1.FileName = ""
@@ -181,9 +178,8 @@ Public Class GraphForm
 
         Else
 
-            FileName = SaveFileDialog1.FileName
             Timer1.Enabled = False
-            Chart.Draw2File(FileName)
+            Chart.Draw2File(SaveFileDialog1.FileName)
 
         End If
 

@@ -128,8 +128,7 @@ Public Class MainScreen
             Status = oCP.Read(1000)
         Catch
         End Try
-        Dim stringRead As String = oCP.InputStreamString
-        Verify.SummaryTextBox.Text = stringRead
+        Verify.SummaryTextBox.Text = oCP.InputStreamString
         oCP.ClearBothBuffers()
 
         oCP.Close()
@@ -396,7 +395,7 @@ Public Class MainScreen
                             ' Dir returns the bare file name when the file exists and an empty
                             ' string otherwise. The comparison then only passes when the file
                             ' exists at the path held in DATFileName.
-                            FileName = Dir("C:\HOISTMAN.DAT")
+                            FileName = Dir(DATFileName)
                             FullFileName = "C:\" & FileName
                             If FullFileName = DATFileName Then
                                 Try
@@ -601,17 +600,17 @@ Public Class MainScreen
             End Try
 
             ' Differential mode adds each tension step larger than Hysteresis to the hand.
-            ' Otherwise the hand decays toward zero by Counter per tick. For example, with steady
+            ' Otherwise the hand decays toward zero by DecayStep per tick. For example, with steady
             ' tension a hand at 35 goes to 25, 15, 5, then 0.
             If DiffTension = True Then
                 Difference = Val(TENSION) - Val(LastTension)
                 If Math.Abs(Difference) > Hysteresis Then
                     MainScreenMenu.AxMeter.HandValue += Difference
                 Else
-                    If MainScreenMenu.AxMeter.HandValue > Counter Then
-                        MainScreenMenu.AxMeter.HandValue -= Counter
-                    ElseIf MainScreenMenu.AxMeter.HandValue < -Counter Then
-                        MainScreenMenu.AxMeter.HandValue += Counter
+                    If MainScreenMenu.AxMeter.HandValue > DecayStep Then
+                        MainScreenMenu.AxMeter.HandValue -= DecayStep
+                    ElseIf MainScreenMenu.AxMeter.HandValue < -DecayStep Then
+                        MainScreenMenu.AxMeter.HandValue += DecayStep
                     Else
                         MainScreenMenu.AxMeter.HandValue = 0
                     End If
@@ -756,7 +755,7 @@ Public Class MainScreen
     ''' <summary>
     ''' The amount by which the differential hand falls back toward zero on each quiet tick.
     ''' </summary>
-    Private Counter As Double = 10
+    Private DecayStep As Double = 10
 
 #End Region
 
