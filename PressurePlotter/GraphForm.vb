@@ -1,5 +1,3 @@
-Imports Microsoft.StdFormat
-Imports MSDATASRC
 Imports RMChart
 Imports System.Drawing.Printing
 Imports System.ComponentModel

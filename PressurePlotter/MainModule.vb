@@ -1,5 +1,3 @@
-Imports Microsoft.StdFormat
-Imports MSDATASRC
 Imports System.Drawing.Printing
 
 Public Module MainModule

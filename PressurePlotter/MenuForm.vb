@@ -1,4 +1,3 @@
-Imports AxRMCHARTLib.AxRMChart
 Imports System.Text
 Partial Public Class MenuForm
 
